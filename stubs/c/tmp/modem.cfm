@@ -1,0 +1,4 @@
+Port=COM1
+BaudRate=19200
+FlowControl=3
+Number=5551234

@@ -179,7 +179,8 @@
 		Me._stsStatusBar_Panel1.BorderSides = System.Windows.Forms.ToolStripStatusLabelBorderSides.All
 		Me._stsStatusBar_Panel1.Margin = New System.Windows.Forms.Padding(0)
 		Me._stsStatusBar_Panel1.Size = New System.Drawing.Size(96, 17)
-		Me._stsStatusBar_Panel1.AutoSize = False
+		Me._stsStatusBar_Panel1.AutoSize = True
+		Me._stsStatusBar_Panel1.Spring = True
 		Me.fraCommon.Text = "Common Functions"
 		Me.fraCommon.Size = New System.Drawing.Size(505, 129)
 		Me.fraCommon.Location = New System.Drawing.Point(8, 8)

@@ -561,6 +561,13 @@ Private Sub frmAlphaDvr_FormClosed(ByVal eventSender As System.Object, ByVal eve
 	
 End Sub
 
+'The strip does not draw its own Text: its panel shows it, on one line.
+Private Sub stsStatusBar_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles stsStatusBar.TextChanged
+
+	_stsStatusBar_Panel1.Text = Replace(stsStatusBar.Text, vbCrLf, " ")
+	
+End Sub
+
 'This subroutine sets the phone number and tries to set the session's
 'phone number.
 Private Sub SetTele_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles SetTele.Click

@@ -84,8 +84,10 @@ Public MustInherit Class Session
 		If Window IsNot Nothing Then Window.Hide()
 	End Sub
 
+	'A window manager may refuse Activate just after the user clicked another window; BringToFront
+	'raises the window all the same.
 	Public Sub SetForegroundWindow()
-		If Window IsNot Nothing Then Window.Activate()
+		If Window IsNot Nothing Then Window.Activate() : Window.BringToFront()
 	End Sub
 
 	Public Sub CloseApp()

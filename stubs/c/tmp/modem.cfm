@@ -1,4 +1,4 @@
-; Stand-in session file for c:\tmp\modem.cfm: Key=Value lines that OpenSessionFile applies.
+; Stand-in session file for c:\tmp\modem.cfm, read by OpenSessionFile.
 Port=COM1
 BaudRate=19200
 FlowControl=3

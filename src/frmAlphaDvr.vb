@@ -301,13 +301,14 @@ Private Sub cmdReceiveFile_Click(ByVal eventSender As System.Object, ByVal event
 	FType = CShort(Val(Protocol)) 'Echo in terminal window
 	Session.ReceiveFile("", FullPathToFile, FType, True)
 		
-	' Only a success or failure state ends this loop; every other state, TRS_NORMAL included,
-	' keeps polling on the UI thread.
+	' A success or failure state ends this loop, and so does TRS_NORMAL, which means the transfer did not
+	' start; the sending and receiving states keep polling on the UI thread.
 	Do
 		
 		Select Case Session.GetTransferState
 			Case TRS_NORMAL
 			    stsStatusBar.Text = "Unable to transfer " & FullPathToFile
+					Exit Do
 			Case TRS_SENDING
                         stsStatusBar.Text = "Sending " & FullPathToFile 
 					
@@ -357,6 +358,7 @@ Private Sub cmdSendFile_Click(ByVal eventSender As System.Object, ByVal eventArg
 		Select Case Session.GetTransferState
 			Case TRS_NORMAL
 			    stsStatusBar.Text = "Unable to transfer " & FullPathToFile
+					Exit Do
 			Case TRS_SENDING
                 stsStatusBar.Text = "Sending " & FullPathToFile
 			Case TRS_RECEIVING

@@ -21,7 +21,7 @@
 
 	Public WithEvents cmdOpenSessionSSH As System.Windows.Forms.Button
 	Public WithEvents cmdCreateSSH As System.Windows.Forms.Button
-	Public WithEvents Frame3 As System.Windows.Forms.GroupBox
+	Public WithEvents fraSSH As System.Windows.Forms.GroupBox
 	Public WithEvents _stsStatusBar_Panel1 As System.Windows.Forms.ToolStripStatusLabel
 	Public WithEvents stsStatusBar As System.Windows.Forms.StatusStrip
 	Public WithEvents cmdSetFocus As System.Windows.Forms.Button
@@ -41,7 +41,7 @@
 	Public WithEvents cmdSetHost As System.Windows.Forms.Button
 	Public WithEvents cmdGetHost As System.Windows.Forms.Button
 	Public WithEvents cmdCreateTelnetObject As System.Windows.Forms.Button
-	Public WithEvents Frame2 As System.Windows.Forms.GroupBox
+	Public WithEvents fraTelnet As System.Windows.Forms.GroupBox
 	Public WithEvents cmdGetPortName As System.Windows.Forms.Button
 	Public WithEvents cmdGetCurrentPort As System.Windows.Forms.Button
 	Public WithEvents cmdSetCurrentPort As System.Windows.Forms.Button
@@ -55,7 +55,7 @@
 	Public WithEvents cmdHangup As System.Windows.Forms.Button
 	Public WithEvents cmdCreateObject As System.Windows.Forms.Button
 	Public WithEvents cmdNewSession As System.Windows.Forms.Button
-	Public WithEvents Frame1 As System.Windows.Forms.GroupBox
+	Public WithEvents fraRS232 As System.Windows.Forms.GroupBox
 	Public WithEvents cmdExit As System.Windows.Forms.Button
 	'NOTE: The following procedure is required by the Windows Form Designer
 	'It can be modified using the Windows Form Designer.
@@ -64,7 +64,7 @@
 		Dim resources As System.Resources.ResourceManager = New System.Resources.ResourceManager(GetType(frmAlphaDvr))
 		Me.components = New System.ComponentModel.Container
 		Me.ToolTip1 = New System.Windows.Forms.ToolTip(components)
-		Me.Frame3 = New System.Windows.Forms.GroupBox
+		Me.fraSSH = New System.Windows.Forms.GroupBox
 		Me.cmdOpenSessionSSH = New System.Windows.Forms.Button
 		Me.cmdCreateSSH = New System.Windows.Forms.Button
 		Me.stsStatusBar = New System.Windows.Forms.StatusStrip
@@ -82,12 +82,12 @@
 		Me.cmdDisconnect = New System.Windows.Forms.Button
 		Me.cmdSendKeystroke = New System.Windows.Forms.Button
 		Me.cmdSendFile = New System.Windows.Forms.Button
-		Me.Frame2 = New System.Windows.Forms.GroupBox
+		Me.fraTelnet = New System.Windows.Forms.GroupBox
 		Me.cmdTest = New System.Windows.Forms.Button
 		Me.cmdSetHost = New System.Windows.Forms.Button
 		Me.cmdGetHost = New System.Windows.Forms.Button
 		Me.cmdCreateTelnetObject = New System.Windows.Forms.Button
-		Me.Frame1 = New System.Windows.Forms.GroupBox
+		Me.fraRS232 = New System.Windows.Forms.GroupBox
 		Me.cmdGetPortName = New System.Windows.Forms.Button
 		Me.cmdGetCurrentPort = New System.Windows.Forms.Button
 		Me.cmdSetCurrentPort = New System.Windows.Forms.Button
@@ -102,11 +102,11 @@
 		Me.cmdCreateObject = New System.Windows.Forms.Button
 		Me.cmdNewSession = New System.Windows.Forms.Button
 		Me.cmdExit = New System.Windows.Forms.Button
-		Me.Frame3.SuspendLayout()
+		Me.fraSSH.SuspendLayout()
 		Me.stsStatusBar.SuspendLayout()
 		Me.fraCommon.SuspendLayout()
-		Me.Frame2.SuspendLayout()
-		Me.Frame1.SuspendLayout()
+		Me.fraTelnet.SuspendLayout()
+		Me.fraRS232.SuspendLayout()
 		Me.SuspendLayout()
 		Me.ToolTip1.Active = True
 		Me.Text = "Alpha Driver"
@@ -128,17 +128,17 @@
 		Me.HelpButton = False
 		Me.WindowState = System.Windows.Forms.FormWindowState.Normal
 		Me.Name = "frmAlphaDvr"
-		Me.Frame3.Text = "Alpha.SSH"
-		Me.Frame3.Size = New System.Drawing.Size(505, 73)
-		Me.Frame3.Location = New System.Drawing.Point(8, 368)
-		Me.Frame3.TabIndex = 34
-		Me.Frame3.Font = New System.Drawing.Font("Arial", 8!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-		Me.Frame3.BackColor = System.Drawing.SystemColors.Control
-		Me.Frame3.Enabled = True
-		Me.Frame3.ForeColor = System.Drawing.SystemColors.ControlText
-		Me.Frame3.RightToLeft = System.Windows.Forms.RightToLeft.No
-		Me.Frame3.Visible = True
-		Me.Frame3.Name = "Frame3"
+		Me.fraSSH.Text = "Alpha.SSH"
+		Me.fraSSH.Size = New System.Drawing.Size(505, 73)
+		Me.fraSSH.Location = New System.Drawing.Point(8, 368)
+		Me.fraSSH.TabIndex = 34
+		Me.fraSSH.Font = New System.Drawing.Font("Arial", 8!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+		Me.fraSSH.BackColor = System.Drawing.SystemColors.Control
+		Me.fraSSH.Enabled = True
+		Me.fraSSH.ForeColor = System.Drawing.SystemColors.ControlText
+		Me.fraSSH.RightToLeft = System.Windows.Forms.RightToLeft.No
+		Me.fraSSH.Visible = True
+		Me.fraSSH.Name = "fraSSH"
 		Me.cmdOpenSessionSSH.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
 		Me.cmdOpenSessionSSH.Text = "OpenSession"
 		Me.cmdOpenSessionSSH.Size = New System.Drawing.Size(89, 25)
@@ -360,17 +360,17 @@
 		Me.cmdSendFile.RightToLeft = System.Windows.Forms.RightToLeft.No
 		Me.cmdSendFile.TabStop = True
 		Me.cmdSendFile.Name = "cmdSendFile"
-		Me.Frame2.Text = "Alpha.Telnet"
-		Me.Frame2.Size = New System.Drawing.Size(505, 73)
-		Me.Frame2.Location = New System.Drawing.Point(8, 288)
-		Me.Frame2.TabIndex = 15
-		Me.Frame2.Font = New System.Drawing.Font("Arial", 8!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-		Me.Frame2.BackColor = System.Drawing.SystemColors.Control
-		Me.Frame2.Enabled = True
-		Me.Frame2.ForeColor = System.Drawing.SystemColors.ControlText
-		Me.Frame2.RightToLeft = System.Windows.Forms.RightToLeft.No
-		Me.Frame2.Visible = True
-		Me.Frame2.Name = "Frame2"
+		Me.fraTelnet.Text = "Alpha.Telnet"
+		Me.fraTelnet.Size = New System.Drawing.Size(505, 73)
+		Me.fraTelnet.Location = New System.Drawing.Point(8, 288)
+		Me.fraTelnet.TabIndex = 15
+		Me.fraTelnet.Font = New System.Drawing.Font("Arial", 8!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+		Me.fraTelnet.BackColor = System.Drawing.SystemColors.Control
+		Me.fraTelnet.Enabled = True
+		Me.fraTelnet.ForeColor = System.Drawing.SystemColors.ControlText
+		Me.fraTelnet.RightToLeft = System.Windows.Forms.RightToLeft.No
+		Me.fraTelnet.Visible = True
+		Me.fraTelnet.Name = "fraTelnet"
 		Me.cmdTest.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
 		Me.cmdTest.Text = "Test"
 		Me.cmdTest.Size = New System.Drawing.Size(89, 25)
@@ -427,17 +427,17 @@
 		Me.cmdCreateTelnetObject.RightToLeft = System.Windows.Forms.RightToLeft.No
 		Me.cmdCreateTelnetObject.TabStop = True
 		Me.cmdCreateTelnetObject.Name = "cmdCreateTelnetObject"
-		Me.Frame1.Text = "Alpha.RS232"
-		Me.Frame1.Size = New System.Drawing.Size(505, 137)
-		Me.Frame1.Location = New System.Drawing.Point(8, 144)
-		Me.Frame1.TabIndex = 1
-		Me.Frame1.Font = New System.Drawing.Font("Arial", 8!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-		Me.Frame1.BackColor = System.Drawing.SystemColors.Control
-		Me.Frame1.Enabled = True
-		Me.Frame1.ForeColor = System.Drawing.SystemColors.ControlText
-		Me.Frame1.RightToLeft = System.Windows.Forms.RightToLeft.No
-		Me.Frame1.Visible = True
-		Me.Frame1.Name = "Frame1"
+		Me.fraRS232.Text = "Alpha.RS232"
+		Me.fraRS232.Size = New System.Drawing.Size(505, 137)
+		Me.fraRS232.Location = New System.Drawing.Point(8, 144)
+		Me.fraRS232.TabIndex = 1
+		Me.fraRS232.Font = New System.Drawing.Font("Arial", 8!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+		Me.fraRS232.BackColor = System.Drawing.SystemColors.Control
+		Me.fraRS232.Enabled = True
+		Me.fraRS232.ForeColor = System.Drawing.SystemColors.ControlText
+		Me.fraRS232.RightToLeft = System.Windows.Forms.RightToLeft.No
+		Me.fraRS232.Visible = True
+		Me.fraRS232.Name = "fraRS232"
 		Me.cmdGetPortName.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
 		Me.cmdGetPortName.Text = "GetPortName"
 		Me.cmdGetPortName.Size = New System.Drawing.Size(89, 25)
@@ -634,14 +634,14 @@
 		Me.cmdExit.RightToLeft = System.Windows.Forms.RightToLeft.No
 		Me.cmdExit.TabStop = True
 		Me.cmdExit.Name = "cmdExit"
-		Me.Controls.Add(Frame3)
+		Me.Controls.Add(fraSSH)
 		Me.Controls.Add(stsStatusBar)
 		Me.Controls.Add(fraCommon)
-		Me.Controls.Add(Frame2)
-		Me.Controls.Add(Frame1)
+		Me.Controls.Add(fraTelnet)
+		Me.Controls.Add(fraRS232)
 		Me.Controls.Add(cmdExit)
-		Me.Frame3.Controls.Add(cmdOpenSessionSSH)
-		Me.Frame3.Controls.Add(cmdCreateSSH)
+		Me.fraSSH.Controls.Add(cmdOpenSessionSSH)
+		Me.fraSSH.Controls.Add(cmdCreateSSH)
 		Me.stsStatusBar.Items.AddRange(New System.Windows.Forms.ToolStripItem(){Me._stsStatusBar_Panel1})
 		Me.fraCommon.Controls.Add(cmdSetFocus)
 		Me.fraCommon.Controls.Add(cmdReceiveFile)
@@ -655,28 +655,28 @@
 		Me.fraCommon.Controls.Add(cmdDisconnect)
 		Me.fraCommon.Controls.Add(cmdSendKeystroke)
 		Me.fraCommon.Controls.Add(cmdSendFile)
-		Me.Frame2.Controls.Add(cmdTest)
-		Me.Frame2.Controls.Add(cmdSetHost)
-		Me.Frame2.Controls.Add(cmdGetHost)
-		Me.Frame2.Controls.Add(cmdCreateTelnetObject)
-		Me.Frame1.Controls.Add(cmdGetPortName)
-		Me.Frame1.Controls.Add(cmdGetCurrentPort)
-		Me.Frame1.Controls.Add(cmdSetCurrentPort)
-		Me.Frame1.Controls.Add(cmdGetBaudRate)
-		Me.Frame1.Controls.Add(cmdSetBaudRate)
-		Me.Frame1.Controls.Add(cmdGetFlowControl)
-		Me.Frame1.Controls.Add(cmdSetFlowControl)
-		Me.Frame1.Controls.Add(cmdGetTele)
-		Me.Frame1.Controls.Add(SetTele)
-		Me.Frame1.Controls.Add(cmdOpenSession)
-		Me.Frame1.Controls.Add(cmdHangup)
-		Me.Frame1.Controls.Add(cmdCreateObject)
-		Me.Frame1.Controls.Add(cmdNewSession)
-		Me.Frame3.ResumeLayout(False)
+		Me.fraTelnet.Controls.Add(cmdTest)
+		Me.fraTelnet.Controls.Add(cmdSetHost)
+		Me.fraTelnet.Controls.Add(cmdGetHost)
+		Me.fraTelnet.Controls.Add(cmdCreateTelnetObject)
+		Me.fraRS232.Controls.Add(cmdGetPortName)
+		Me.fraRS232.Controls.Add(cmdGetCurrentPort)
+		Me.fraRS232.Controls.Add(cmdSetCurrentPort)
+		Me.fraRS232.Controls.Add(cmdGetBaudRate)
+		Me.fraRS232.Controls.Add(cmdSetBaudRate)
+		Me.fraRS232.Controls.Add(cmdGetFlowControl)
+		Me.fraRS232.Controls.Add(cmdSetFlowControl)
+		Me.fraRS232.Controls.Add(cmdGetTele)
+		Me.fraRS232.Controls.Add(SetTele)
+		Me.fraRS232.Controls.Add(cmdOpenSession)
+		Me.fraRS232.Controls.Add(cmdHangup)
+		Me.fraRS232.Controls.Add(cmdCreateObject)
+		Me.fraRS232.Controls.Add(cmdNewSession)
+		Me.fraSSH.ResumeLayout(False)
 		Me.stsStatusBar.ResumeLayout(False)
 		Me.fraCommon.ResumeLayout(False)
-		Me.Frame2.ResumeLayout(False)
-		Me.Frame1.ResumeLayout(False)
+		Me.fraTelnet.ResumeLayout(False)
+		Me.fraRS232.ResumeLayout(False)
 		Me.ResumeLayout(False)
 		Me.PerformLayout()
 	End Sub

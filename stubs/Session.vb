@@ -176,9 +176,9 @@ Public MustInherit Class Session
 	'Sends what the virtual key types: letters, digits, Space, Backspace, Tab, Enter (CR) and Esc.
 	Public Sub SendKeystroke(key As Integer, shift As Boolean, ctrl As Boolean, alt As Boolean)
 		Select Case key
-			Case 65 To 90
+			Case Keys.A To Keys.Z
 				SendLine(ChrW(If(ctrl, key - 64, If(shift, key, key + 32))))
-			Case 48 To 57, 32, 8, 9, 13, 27
+			Case Keys.D0 To Keys.D9, Keys.Space, Keys.Back, Keys.Tab, Keys.Enter, Keys.Escape
 				SendLine(ChrW(key))
 		End Select
 	End Sub

@@ -166,6 +166,7 @@ Public Class FormTests
 	Public Sub SetFocusBringsSessionWindowToFront()
 		Click(Main.cmdCreateSSH)
 		Click(Main.cmdShow)
+		Assert.True(Eventually(Function() Form.ActiveForm Is SessionWindows().Single()))
 		Main.Activate()
 		Assert.True(Eventually(Function() Form.ActiveForm Is Main))
 		Click(Main.cmdSetFocus)
